@@ -9,11 +9,16 @@ T=$(mktemp -d)
 trap 'kill $PID 2>/dev/null; rm -rf "$T"' EXIT
 PID=0 passed=0 failed=0
 
-# Waits for a window whose title matches, then gives it the focus.
+# Waits for a window whose title matches, then gives it the focus. The search is repeated,
+# since xdotool gives up when a window closes while it looks.
 focus() {
   local w
-  w=$(timeout 20 xdotool search --sync --name "$1" | head -1)
-  [ -n "$w" ] && xdotool windowfocus --sync "$w" && sleep 0.5
+  for _ in $(seq 80); do
+    w=$(xdotool search --name "$1" 2>/dev/null | head -1)
+    [ -n "$w" ] && timeout 5 xdotool windowfocus --sync "$w" 2>/dev/null && sleep 0.5 && return 0
+    sleep 0.25
+  done
+  return 1
 }
 start() { mono "$EXE" >>"$T/log" 2>&1 & PID=$!; focus '^HEX to BIN converter$'; }
 begin() { focus '^HEX to BIN converter$' && xdotool key Return; }
