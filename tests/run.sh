@@ -20,7 +20,7 @@ focus() {
   done
   return 1
 }
-start() { mono "$EXE" >>"$T/log" 2>&1 & PID=$!; focus '^HEX to BIN converter$'; }
+start() { mono "$EXE" >/dev/null 2>&1 & PID=$!; focus '^HEX to BIN converter$'; }
 begin() { focus '^HEX to BIN converter$' && xdotool key Return; }
 pick() { focus "$1" && xdotool type --delay 20 "$2" && xdotool key Return; }
 # Mono may exit with 255 after End once the work is done, so the test asks only that it ended.
