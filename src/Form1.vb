@@ -30,9 +30,11 @@ Public Class Form1
         SaveFileDialog1.Title = "Enter save filename"
 1000:
         ' Reset on every pass, because GoTo 1000 returns here for each further file. idx1 starts
-        ' at -1 so the first pair lands at index 0.
+        ' at -1 so the first pair lands at index 0, and Dim1 starts empty so a file without pairs
+        ' writes no bytes.
         MyStr = ""
         idx1 = -1
+        Dim1 = New Byte() {}
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             kh = System.IO.File.ReadAllBytes(OpenFileDialog1.FileName)
             Dim Vect(kh.Length) As Char
@@ -59,9 +61,10 @@ Public Class Form1
 
         Next
 
-        ' Spaces and line breaks are stripped so that pairs line up across lines. For example, "7B
-        ' 7A" then a line break then "30" becomes "7B7A30".
+        ' Spaces, tabs and line breaks are stripped so that pairs line up across lines. For example,
+        ' "7B 7A" then a line break then "30" becomes "7B7A30".
         MyStr = MyStr.Replace(" ", "")
+        MyStr = MyStr.Replace(vbTab, "")
         MyStr = MyStr.Replace(vbCr, "")
         MyStr = MyStr.Replace(vbLf, "")
         ' The cases below match only uppercase digits, so lowercase hex is folded to uppercase
@@ -79,8 +82,8 @@ Public Class Form1
             s2 = Mid(MyStr, i + 1, 1)
 
 
-            ' The first digit of the pair sets the high nibble and resets dec for this byte. For
-            ' example, "7B" gives &H70 + &HB = &H7B, which is 123.
+            ' The first digit of the pair sets the high nibble and resets dec for this byte; any
+            ' other character counts as 0. For example, "7B" gives &H70 + &HB = &H7B, which is 123.
             Select Case s1
                 Case "0"
                     dec = &H0
@@ -114,6 +117,8 @@ Public Class Form1
                     dec = &HE0
                 Case "F"
                     dec = &HF0
+                Case Else
+                    dec = &H0
             End Select
 
             Select Case s2

@@ -32,21 +32,24 @@ result() {
   if [ "$2" = 0 ]; then echo "PASS $1"; passed=$((passed + 1)); else echo "FAIL $1"; failed=$((failed + 1)); fi
 }
 
-printf '7b 7a 30 00\r\nff 0\r\n1 a5\r\n' > "$T/first.txt"
-printf '\x7b\x7a\x30\x00\xff\x01\xa5' > "$T/first.expected"
+printf '7b\t7a 30 00\r\nff g5 0\r\n1 a5\r\n' > "$T/first.txt"
+printf '\x7b\x7a\x30\x00\xff\x05\x01\xa5' > "$T/first.expected"
 printf 'c3 4d\r\n' > "$T/second.txt"
 printf '\xc3\x4d' > "$T/second.expected"
+printf ' \t\r\n' > "$T/blank.txt"
 
 start
 result "start: the main window opens" $?
 
 begin && pick '^Select a File to Convert$' "$T/first.txt" && pick '^Enter save filename$' "$T/first.bin" \
   && focus '^Done$' && cmp "$T/first.bin" "$T/first.expected"
-result "convert: lowercase pairs over CR LF lines, one split across a break, become their bytes" $?
+result "convert: lowercase pairs split by spaces or a tab over CR LF lines, one across a break, become their bytes; a mistyped digit reads as 0" $?
 
 xdotool key Return && pick '^Select a File to Convert$' "$T/second.txt" && pick '^Enter save filename$' "$T/second.bin" \
-  && focus '^Done$' && cmp "$T/second.bin" "$T/second.expected" && xdotool key Tab Return && ended
-result "convert another: Yes converts a shorter file with nothing left over, No ends the program" $?
+  && focus '^Done$' && cmp "$T/second.bin" "$T/second.expected" \
+  && xdotool key Return && pick '^Select a File to Convert$' "$T/blank.txt" && pick '^Enter save filename$' "$T/blank.bin" \
+  && focus '^Done$' && cmp "$T/blank.bin" /dev/null && xdotool key Tab Return && ended
+result "convert another: Yes converts a shorter file, then a blank one, with nothing left over; No ends the program" $?
 kill $PID 2>/dev/null
 
 start && begin && focus '^Select a File to Convert$' && xdotool key Escape \
