@@ -23,6 +23,11 @@ focus() {
 start() { mono "$EXE" >/dev/null 2>&1 & PID=$!; focus '^HEX to BIN converter$'; }
 begin() { focus '^HEX to BIN converter$' && xdotool key Return; }
 pick() { focus "$1" && xdotool type --delay 20 "$2" && xdotool key Return; }
+# Converts $T/$1.txt to $T/$1.bin through both dialogs and compares it with $T/$1.expected.
+convert() {
+  pick '^Select a File to Convert$' "$T/$1.txt" && pick '^Enter save filename$' "$T/$1.bin" \
+    && focus '^Done$' && cmp "$T/$1.bin" "$T/$1.expected"
+}
 # Mono may exit with 255 after End once the work is done, so the test asks only that it ended.
 ended() {
   for _ in $(seq 40); do kill -0 $PID 2>/dev/null || return 0; sleep 0.25; done
@@ -37,18 +42,15 @@ printf '\x7b\x7a\x30\x00\xff\x05\x01\xa5' > "$T/first.expected"
 printf 'c3 4d\r\n' > "$T/second.txt"
 printf '\xc3\x4d' > "$T/second.expected"
 printf ' \t\r\n' > "$T/blank.txt"
+: > "$T/blank.expected"
 
 start
 result "start: the main window opens" $?
 
-begin && pick '^Select a File to Convert$' "$T/first.txt" && pick '^Enter save filename$' "$T/first.bin" \
-  && focus '^Done$' && cmp "$T/first.bin" "$T/first.expected"
+begin && convert first
 result "convert: lowercase pairs split by spaces or a tab over CR LF lines, one across a break, become their bytes; a mistyped digit reads as 0" $?
 
-xdotool key Return && pick '^Select a File to Convert$' "$T/second.txt" && pick '^Enter save filename$' "$T/second.bin" \
-  && focus '^Done$' && cmp "$T/second.bin" "$T/second.expected" \
-  && xdotool key Return && pick '^Select a File to Convert$' "$T/blank.txt" && pick '^Enter save filename$' "$T/blank.bin" \
-  && focus '^Done$' && cmp "$T/blank.bin" /dev/null && xdotool key Tab Return && ended
+xdotool key Return && convert second && xdotool key Return && convert blank && xdotool key Tab Return && ended
 result "convert another: Yes converts a shorter file, then a blank one, with nothing left over; No ends the program" $?
 kill $PID 2>/dev/null
 
