@@ -4,7 +4,7 @@ Public Class Form1
 
 
         Dim idx1 As Integer
-        Dim Dim1 As Byte()
+        Dim outBytes As Byte()
         Dim s1 As String
         Dim s2 As String
 
@@ -14,9 +14,9 @@ Public Class Form1
         Dim MyStr As String = ""
         Dim OpenFileDialog1 As New OpenFileDialog
         Dim SaveFileDialog1 As New SaveFileDialog
-        Dim kh As Byte()
+        Dim inBytes As Byte()
         Dim savefilename As String
-        Dim s100 As String
+        Dim message As String
 
         Dim result As Integer
 
@@ -30,14 +30,14 @@ Public Class Form1
         SaveFileDialog1.Title = "Enter save filename"
 1000:
         ' Reset on every pass, because GoTo 1000 returns here for each further file. idx1 starts
-        ' at -1 so the first pair lands at index 0, and Dim1 starts empty so a file without pairs
-        ' writes no bytes.
+        ' at -1 so the first pair lands at index 0, and outBytes starts empty so a file without
+        ' pairs writes no bytes.
         MyStr = ""
         idx1 = -1
-        Dim1 = New Byte() {}
+        outBytes = New Byte() {}
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            kh = System.IO.File.ReadAllBytes(OpenFileDialog1.FileName)
-            Dim Vect(kh.Length) As Char
+            inBytes = System.IO.File.ReadAllBytes(OpenFileDialog1.FileName)
+            Dim Vect(inBytes.Length) As Char
 
 
         Else
@@ -54,8 +54,8 @@ Public Class Form1
             End
         End If
 
-        For j = 0 To kh.Length - 1
-            i = kh(j)
+        For j = 0 To inBytes.Length - 1
+            i = inBytes(j)
 
             MyStr += CStr(Chr(i))
 
@@ -75,7 +75,7 @@ Public Class Form1
             idx1 += 1
 
             ' The array grows by one element per pair and keeps the bytes already stored.
-            ReDim Preserve Dim1(idx1)
+            ReDim Preserve outBytes(idx1)
 
 
             s1 = Mid(MyStr, i, 1)
@@ -157,14 +157,14 @@ Public Class Form1
             End Select
 
 
-            Dim1(idx1) = dec
+            outBytes(idx1) = dec
         Next
 
 
-        System.IO.File.WriteAllBytes(savefilename, Dim1)
-        s100 = "FIle " & savefilename & " created"
-        s100 += vbCrLf + "Convert another?"
-        result = MsgBox(s100, MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "Done")
+        System.IO.File.WriteAllBytes(savefilename, outBytes)
+        message = "FIle " & savefilename & " created"
+        message += vbCrLf + "Convert another?"
+        result = MsgBox(message, MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "Done")
         If result = MsgBoxResult.No Then
             End
         End If
