@@ -37,7 +37,6 @@ Public Class Form1
         outBytes = New Byte() {}
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             inBytes = System.IO.File.ReadAllBytes(OpenFileDialog1.FileName)
-            Dim Vect(inBytes.Length) As Char
 
 
         Else
@@ -55,9 +54,7 @@ Public Class Form1
         End If
 
         For j = 0 To inBytes.Length - 1
-            i = inBytes(j)
-
-            MyStr += CStr(Chr(i))
+            MyStr += Chr(inBytes(j))
 
         Next
 
